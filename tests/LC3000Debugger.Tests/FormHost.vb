@@ -6,6 +6,8 @@ Public NotInheritable Class FormHost
 
     Public Shared ReadOnly SavedSendUid As String = "42"
     Public ReadOnly Form As Form1
+    ''' <summary>The UID box as the start left it, before any test typed in it.</summary>
+    Public ReadOnly UidAtStart As String
 
     Public Sub New()
         Dim settings = LC_3000_Debugger.My.MySettings.Default
@@ -27,6 +29,7 @@ Public NotInheritable Class FormHost
         ui.Start()
         Assert.True(shown.WaitOne(30000), "Form1 was not shown")
         Form = created
+        UidAtStart = Read(Function() Form.tb_SendUID.Text)
     End Sub
 
     Public Sub Run(ByVal action As Action)
@@ -40,9 +43,44 @@ Public NotInheritable Class FormHost
     Public Sub Click(ByVal button As Button)
         Run(Sub() button.PerformClick())
     End Sub
+
+    ''' <summary>
+    ''' Clicks a button that shows a message box, and closes the box. Returns its caption and text,
+    ''' or Nothing when no box came.
+    ''' </summary>
+    Public Function ClickForMessage(ByVal button As Button) As String
+        Form.BeginInvoke(New Action(Sub() button.PerformClick()))
+        Dim deadline = Date.Now.AddSeconds(5)
+        Do While Date.Now < deadline
+            Dim box = Read(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.GetType().Name = "MessageBoxForm"))
+            If box IsNot Nothing Then
+                Dim message = box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                Run(Sub() box.Close())
+                Return message
+            End If
+            Threading.Thread.Sleep(20)
+        Loop
+        Return Nothing
+    End Function
+
+    ''' <summary>Sets the port to the module stand-in at 115200 baud and opens it.</summary>
+    Public Sub OpenPort()
+        Run(Sub()
+                Form.comboPort.Text = ModuleStub.PortPath
+                Form.comboBardRate.Text = "115200"
+                If Not Form.MSCOMM1.IsOpen Then Form.btn_OpenCloseCommPort.PerformClick()
+            End Sub)
+        Assert.True(Read(Function() Form.MSCOMM1.IsOpen), "the port to the module stand-in did not open")
+    End Sub
+
+    Public Sub ClosePort()
+        Run(Sub()
+                If Form.MSCOMM1.IsOpen Then Form.btn_OpenCloseCommPort.PerformClick()
+            End Sub)
+    End Sub
 End Class
 
 <CollectionDefinition("Form1")>
 Public Class FormCollection
-    Implements ICollectionFixture(Of FormHost)
+    Implements ICollectionFixture(Of FormHost), ICollectionFixture(Of ModuleStub)
 End Class

@@ -12,7 +12,7 @@ Public Class StartAndSettingsTests
     Public Sub Start_TitlesTheWindow_FillsSavedSettings_RunsReceiver()
         Dim version = GetType(Form1).Assembly.GetName().Version.ToString()
         Assert.Equal("LC-3000 Debugger(Bulid:" & version & ")", host.Read(Function() f.Text))
-        Assert.Equal(FormHost.SavedSendUid, host.Read(Function() f.tb_SendUID.Text))
+        Assert.Equal(FormHost.SavedSendUid, host.UidAtStart)
         Dim receiver = CType(GetType(Form1).GetField("g_ThreadRecv", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Threading.Thread)
         Assert.True(receiver.IsAlive)
     End Sub
