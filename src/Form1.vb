@@ -570,7 +570,8 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Runs on a serial-port worker thread. It only stamps the time and wakes the receiver thread,
+    ''' Runs on a serial-port worker thread, or on the receiver thread under Mono, which never raises
+    ''' the event. It only stamps the time and wakes the receiver thread,
     ''' which does the reading.
     ''' </summary>
     Private Sub MSCOMM1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles MSCOMM1.DataReceived
@@ -632,6 +633,8 @@ Public Class Form1
                 End If
             End If
 
+            ' Mono never raises DataReceived, so bytes waiting in the port raise it here instead.
+            If (MSCOMM1.IsOpen AndAlso MSCOMM1.BytesToRead > 0) Then MSCOMM1_DataReceived(MSCOMM1, Nothing)
             ' The 10 ms wait bounds how long the loop goes without checking the stop flag and the
             ' quiet timeout.
             WaitResult = evt_ThreadRcvd.WaitOne(10)

@@ -73,7 +73,12 @@ Public NotInheritable Class FormHost
         Assert.True(Read(Function() Form.MSCOMM1.IsOpen), "the port to the module stand-in did not open")
     End Sub
 
+    ''' <summary>
+    ''' Waits a moment first, so the receiver thread has read the stand-in's last echo: a read
+    ''' that races the Close fails on the closed port and ends that thread.
+    ''' </summary>
     Public Sub ClosePort()
+        Threading.Thread.Sleep(50)
         Run(Sub()
                 If Form.MSCOMM1.IsOpen Then Form.btn_OpenCloseCommPort.PerformClick()
             End Sub)
