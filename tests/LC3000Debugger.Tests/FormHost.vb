@@ -40,6 +40,10 @@ Public NotInheritable Class FormHost
         Return CType(Form.Invoke(getter), T)
     End Function
 
+    Public Function Log() As String
+        Return Read(Function() Form.rtb_Log.Text)
+    End Function
+
     Public Sub Click(ByVal button As Button)
         Run(Sub() button.PerformClick())
     End Sub

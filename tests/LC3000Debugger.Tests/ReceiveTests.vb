@@ -33,10 +33,6 @@ Public Class ReceiveTests
         stub.Clear()
     End Sub
 
-    Private Function Log() As String
-        Return host.Read(Function() f.rtb_Log.Text)
-    End Function
-
     Private Function Count(ByVal text As String, ByVal part As String) As Integer
         Return (text.Length - text.Replace(part, "").Length) \ part.Length
     End Function
@@ -44,11 +40,11 @@ Public Class ReceiveTests
     ''' <summary>Waits up to five seconds for the log to contain part, then 300 ms more.</summary>
     Private Function LogWith(ByVal part As String) As String
         Dim deadline = Date.Now.AddSeconds(5)
-        Do Until Log().Contains(part) OrElse Date.Now > deadline
+        Do Until host.Log().Contains(part) OrElse Date.Now > deadline
             Threading.Thread.Sleep(20)
         Loop
         Threading.Thread.Sleep(300)
-        Return Log()
+        Return host.Log()
     End Function
 
     Private Function ColourOf(ByVal part As String) As Color

@@ -14,10 +14,6 @@ Public Class SerialJobsTests
         f = host.Form
     End Sub
 
-    Private Function Log() As String
-        Return host.Read(Function() f.rtb_Log.Text)
-    End Function
-
     ''' <summary>Clicks each button and checks its frame reaches the module and is logged.</summary>
     Private Sub AssertFrames(ByVal ParamArray clicks As Object())
         host.OpenPort()
@@ -26,7 +22,7 @@ Public Class SerialJobsTests
             stub.Clear()
             host.Click(CType(clicks(i), Button))
             Assert.True(stub.WaitFor(frame & vbCrLf), frame & " did not arrive; got " & stub.ReceivedText())
-            Assert.Contains("Send: " & frame & vbCrLf, Log())
+            Assert.Contains("Send: " & frame & vbCrLf, host.Log())
         Next
     End Sub
 

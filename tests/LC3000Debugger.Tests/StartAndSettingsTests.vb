@@ -45,7 +45,7 @@ Public Class StartAndSettingsTests
     Public Sub Clear_EmptiesTheLog()
         host.Run(Sub() f.rtb_Log.AppendText("12:00:000 Recv: x" & vbNewLine))
         host.Click(f.btn_ClrLog)
-        Assert.Equal("", host.Read(Function() f.rtb_Log.Text))
+        Assert.Equal("", host.Log())
     End Sub
 
     ''' <summary>
