@@ -5,7 +5,7 @@
 # Where there is no screen (DISPLAY unset) it starts Xvfb on :99 first.
 set -eu
 cd "$(dirname "$0")"
-dotnet build src >/dev/null
+dotnet build src --nologo -v q
 gcc -shared -fPIC -o stubs/modemlines.so stubs/modemlines.c -ldl
 if [ -z "${DISPLAY:-}" ]; then
   Xvfb :99 -screen 0 1280x800x24 >/dev/null 2>&1 &

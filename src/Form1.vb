@@ -571,8 +571,7 @@ Public Class Form1
     End Sub
     ''' <summary>
     ''' Runs on a serial-port worker thread, or on the receiver thread under Mono, which never raises
-    ''' the event. It only stamps the time and wakes the receiver thread,
-    ''' which does the reading.
+    ''' the event. It only stamps the time and wakes the receiver thread, which does the reading.
     ''' </summary>
     Private Sub MSCOMM1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles MSCOMM1.DataReceived
         g_RecvTick = My.Computer.Clock.TickCount
