@@ -1,6 +1,7 @@
 ''' <summary>
-''' Starts Form1 as the program does, on a UI thread of its own, and lets the tests work its
-''' controls there. The form is never closed: Form1_FormClosing ends the process with End.
+''' Starts Form1 as the program does (My.Forms.Form1, run as the main form), on a UI thread of its
+''' own, and lets the tests work its controls there. The form is never closed: Form1_FormClosing
+''' ends the process with End.
 ''' </summary>
 Public NotInheritable Class FormHost
 
@@ -20,7 +21,7 @@ Public NotInheritable Class FormHost
         Dim created As Form1 = Nothing
         Dim ui As New Threading.Thread(
             Sub()
-                created = New Form1()
+                created = LC_3000_Debugger.My.MyProject.Forms.Form1
                 AddHandler created.Shown, Sub() shown.Set()
                 Application.Run(created)
             End Sub)
