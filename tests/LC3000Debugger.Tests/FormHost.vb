@@ -55,17 +55,14 @@ Public NotInheritable Class FormHost
     ''' </summary>
     Public Function ClickForMessage(ByVal button As Button) As String
         Form.BeginInvoke(New Action(Sub() button.PerformClick()))
-        Dim deadline = Date.Now.AddSeconds(5)
-        Do While Date.Now < deadline
-            Dim box = Read(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.GetType().Name = "MessageBoxForm"))
-            If box IsNot Nothing Then
-                Dim message = box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
-                Run(Sub() box.Close())
-                Return message
-            End If
-            Threading.Thread.Sleep(20)
-        Loop
-        Return Nothing
+        Dim box As Form = Nothing
+        If Not Poll.Until(Function()
+                              box = Read(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.GetType().Name = "MessageBoxForm"))
+                              Return box IsNot Nothing
+                          End Function) Then Return Nothing
+        Dim message = box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+        Run(Sub() box.Close())
+        Return message
     End Function
 
     ''' <summary>Sets the port to the module stand-in at 115200 baud and opens it.</summary>
@@ -89,6 +86,18 @@ Public NotInheritable Class FormHost
             End Sub)
     End Sub
 End Class
+
+''' <summary>The tests' one wait: polls condition every 20 ms for up to five seconds.</summary>
+Public Module Poll
+    Public Function Until(ByVal condition As Func(Of Boolean)) As Boolean
+        Dim deadline = Date.Now.AddSeconds(5)
+        Do Until condition()
+            If Date.Now > deadline Then Return False
+            Threading.Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+End Module
 
 <CollectionDefinition("Form1")>
 Public Class FormCollection

@@ -59,12 +59,7 @@ Public NotInheritable Class ModuleStub
 
     ''' <summary>Waits up to five seconds for the received text to contain expected.</summary>
     Public Function WaitFor(ByVal expected As String) As Boolean
-        Dim deadline = Date.Now.AddSeconds(5)
-        Do Until ReceivedText().Contains(expected)
-            If Date.Now > deadline Then Return False
-            Threading.Thread.Sleep(20)
-        Loop
-        Return True
+        Return Poll.Until(Function() ReceivedText().Contains(expected))
     End Function
 
     ''' <summary>Plays the module: the stand-in writes this to the program, each LF as CRLF.</summary>

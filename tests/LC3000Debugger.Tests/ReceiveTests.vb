@@ -39,10 +39,7 @@ Public Class ReceiveTests
 
     ''' <summary>Waits up to five seconds for the log to contain part, then 300 ms more.</summary>
     Private Function LogWith(ByVal part As String) As String
-        Dim deadline = Date.Now.AddSeconds(5)
-        Do Until host.Log().Contains(part) OrElse Date.Now > deadline
-            Threading.Thread.Sleep(20)
-        Loop
+        Poll.Until(Function() host.Log().Contains(part))
         Threading.Thread.Sleep(300)
         Return host.Log()
     End Function

@@ -172,10 +172,7 @@ Public Class SerialJobsTests
     Public Sub AutoRepeatSend_SendsAllByteValuesEachTick_UntilMax()
         Dim block = Enumerable.Range(0, 256).Select(Function(b) CByte(b)).ToArray()
         StartAutoRepeat(3)
-        Dim deadline = Date.Now.AddSeconds(5)
-        Do While host.Read(Function() f.bt_AutoRepeatSend.Text) = "Stop" AndAlso Date.Now < deadline
-            Threading.Thread.Sleep(20)
-        Loop
+        Poll.Until(Function() host.Read(Function() f.bt_AutoRepeatSend.Text) <> "Stop")
         Assert.Equal("768", host.Read(Function() f.tb_TotalSentCount.Text))
         Threading.Thread.Sleep(300)
         Assert.Equal(block.Concat(block).Concat(block).ToArray(), stub.Received())
