@@ -257,9 +257,10 @@ Public Class Form1
     End Sub
 
     Private Sub bt_SetPriority_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_SetPriority.Click
+        If (Not IsNumeric(tb_Pri_GroupIndex.Text)) Then Return
         Dim tmp_Index As Integer = (tb_Pri_GroupIndex.Text)
-        ' D03 pads the index to three digits, so 7 becomes "007". Text that is not a number throws
-        ' here.
+        ' D03 pads the index to three digits, so 7 becomes "007". Text that is not a number sends
+        ' nothing.
         tb_sent_text.Text = "=" & CMD.APP_CMD_SET_PRIORITY & ":" & tmp_Index.ToString("D03") & "," & combo_Priority.SelectedIndex
         btn_SentStr.PerformClick()
     End Sub
@@ -280,6 +281,7 @@ Public Class Form1
     End Sub
 
     Private Sub bt_SetBindList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_SetBindList.Click
+        If (Not IsNumeric(tb_SetBindListIndex.Text)) Then Return
         Dim tmp_Index As Integer = (tb_SetBindListIndex.Text)
         tb_sent_text.Text = "=" & CMD.APP_CMD_SET_BINDLIST & ":" & tmp_Index.ToString("D03") & "," & tb_SetBindListAddr.Text
         btn_SentStr.PerformClick()
@@ -342,8 +344,8 @@ Public Class Form1
 
     ''' <summary>
     ''' Unicast frames as "=" + three-digit UID + ":" + data; UID 5 with "hi" gives "=005:hi".
-    ''' Broadcast uses code 809 in place of the UID. Empty data, or an empty UID in unicast, sends
-    ''' nothing.
+    ''' Broadcast uses code 809 in place of the UID. Empty data, or a UID in unicast that is empty or
+    ''' not a number, sends nothing.
     ''' </summary>
     Private Sub bt_SendData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_SendData.Click
         Dim str_Send As String
@@ -362,7 +364,7 @@ Public Class Form1
             tb_sent_text.Text = "=" & CMD.APP_CMD_BROADCAST & ":" & str_Tmp
             btn_SentStr.PerformClick()
         Else
-            If (tb_SendUID.Text.Length = 0) Then
+            If (Not IsNumeric(tb_SendUID.Text)) Then
                 Return
             End If
             uid_Tmp = tb_SendUID.Text
@@ -453,7 +455,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Start resets the counters. The Timer rejects an interval below 1 ms, so a 0 in
-    ''' num_AutoRepeatInterval throws.
+    ''' num_AutoRepeatInterval, its default, runs at 1 ms.
     ''' </summary>
     Private Sub bt_AutoRepeatSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_AutoRepeatSend.Click
         If Not g_AutoRepeatSendStart Then
@@ -462,7 +464,7 @@ Public Class Form1
             tb_TotalSentCount.Text = g_AutoRepeatSendCount
             g_AutoRepeatSendStart = True
             Timer2.Stop()
-            Timer2.Interval = num_AutoRepeatInterval.Value
+            Timer2.Interval = Math.Max(1, num_AutoRepeatInterval.Value)
             Timer2.Start()
         Else
             Timer2.Stop()
@@ -491,6 +493,13 @@ Public Class Form1
         If (MSCOMM1.IsOpen = False) Then
             OpenDevice()
         End If
+        ' A port that will not open stops the repeat, as reaching Max does, and nothing is written.
+        If (MSCOMM1.IsOpen = False) Then
+            Timer2.Stop()
+            g_AutoRepeatSendStart = False
+            bt_AutoRepeatSend.Text = "Auto Repeat Send"
+            Return
+        End If
         g_AutoSendPktCount = tmp_Buff.Length
         MSCOMM1.Write(tmp_Buff, 0, g_AutoSendPktCount)
 
@@ -515,7 +524,8 @@ Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Runs on the UI thread. The flag check makes a tick that arrives after a stop do nothing.
+    ''' Runs on the UI thread. The flag checks make a tick that arrives after a stop do nothing, and
+    ''' one whose send stopped the repeat count nothing.
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
@@ -524,7 +534,7 @@ Public Class Form1
         End If
 
         SendContinueData()
-        UpdateSendCount()
+        If g_AutoRepeatSendStart Then UpdateSendCount()
     End Sub
 
     ''' <summary>
@@ -668,11 +678,11 @@ Public Class Form1
                                 ' Characters 2 to 4, the three between "=" and ":".
                                 uid = Mid(strInfo_thread, 2, 3)
                                 strData = Strings.Left(strInfo_thread, pos + 1)
-                                ' The packet is logged here, so the quiet-timeout flush is
-                                ' disarmed and its buffer emptied. This keeps it from logging the
-                                ' same bytes a second time.
-                                g_RecvValid = False
-                                g_Str_Rcvd = ""
+                                ' The packet is logged here, so the quiet-timeout buffer keeps
+                                ' only what follows it, and the flush stays armed only if that is
+                                ' not empty. This keeps it from logging the same bytes a second time.
+                                g_RecvValid = (i > pos + 1)
+                                g_Str_Rcvd = Mid(strInfo_thread, pos + 2)
                                 Add_Record(RECORD_TYPE.RECV, strData)
 
                                 strAck = "#" & uid & ":" & vbNewLine

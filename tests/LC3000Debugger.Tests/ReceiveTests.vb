@@ -76,7 +76,7 @@ Public Class ReceiveTests
     End Sub
 
     <Fact>
-    Public Sub AutoReply_LogsStrayTextFirst_AndWaitsForTheCrLf()
+    Public Sub AutoReply_LogsStrayTextBeforeAndAfter_AndWaitsForTheCrLf()
         Start(autoReply:=True)
         stub.Send("xyz=013:CD" & vbLf)
         Assert.True(stub.WaitFor("#013:" & vbCrLf), stub.ReceivedText())
@@ -90,5 +90,8 @@ Public Class ReceiveTests
         stub.Send("GH" & vbLf)
         Assert.True(stub.WaitFor("#014:" & vbCrLf), stub.ReceivedText())
         Assert.Contains("Recv: =014:EFGH" & vbCrLf, LogWith("ACK: #014:"))
+
+        stub.Send("=016:IJ" & vbLf & "trailing text" & vbLf)
+        Assert.Contains("Recv: trailing text" & vbCrLf, LogWith("Recv: trailing text"))
     End Sub
 End Class

@@ -104,6 +104,16 @@ Public Class SerialJobsTests
                      f.bt_GetBindList, "=805:1", f.bt_GetBindListChangedCount, "=804:",
                      f.bt_GetBindMask, "=806:", f.btn_Read_PAIR_Change, "=808:",
                      f.btn_Enter_Pairing_Mode, "=909:1", f.bt_ExitPairingMode, "=909:0")
+
+        stub.Clear()
+        host.Run(Sub()
+                     f.tb_Pri_GroupIndex.Text = "x"
+                     f.bt_SetPriority.PerformClick()
+                     f.tb_SetBindListIndex.Text = ""
+                     f.bt_SetBindList.PerformClick()
+                 End Sub)
+        Threading.Thread.Sleep(300)
+        Assert.Empty(stub.Received())
     End Sub
 
     <Fact>
@@ -152,26 +162,29 @@ Public Class SerialJobsTests
                      f.tb_SendUID.Text = ""
                      f.tb_SendData.Text = "hi"
                      f.bt_SendData.PerformClick()
+                     f.tb_SendUID.Text = "ab"
+                     f.bt_SendData.PerformClick()
                  End Sub)
         Threading.Thread.Sleep(300)
         Assert.Empty(stub.Received())
     End Sub
 
-    Private Sub StartAutoRepeat(ByVal max As Integer)
+    Private Sub StartAutoRepeat(ByVal max As Integer, Optional ByVal interval As Integer = 20)
         host.OpenPort()
         host.Run(Sub()
                      f.TabControl1.SelectedTab = f.TabPage2
-                     f.num_AutoRepeatInterval.Value = 20
+                     f.num_AutoRepeatInterval.Value = interval
                      f.num_MaxCount.Value = max
                  End Sub)
         stub.Clear()
         host.Click(f.bt_AutoRepeatSend)
     End Sub
 
+    ''' <summary>At the interval's default, 0.</summary>
     <Fact>
     Public Sub AutoRepeatSend_SendsAllByteValuesEachTick_UntilMax()
         Dim block = Enumerable.Range(0, 256).Select(Function(b) CByte(b)).ToArray()
-        StartAutoRepeat(3)
+        StartAutoRepeat(3, interval:=0)
         Poll.Until(Function() host.Read(Function() f.bt_AutoRepeatSend.Text) <> "Stop")
         Assert.Equal("768", host.Read(Function() f.tb_TotalSentCount.Text))
         Threading.Thread.Sleep(300)
@@ -189,5 +202,21 @@ Public Class SerialJobsTests
         Threading.Thread.Sleep(300)
         Assert.Equal(CInt(sent), stub.Received().Length)
         Assert.Equal(sent, host.Read(Function() f.tb_TotalSentCount.Text))
+    End Sub
+
+    <Fact>
+    Public Sub AutoRepeatSend_PortThatWillNotOpen_WarnsOnceAndStops()
+        host.ClosePort()
+        host.Run(Sub()
+                     f.comboPort.Text = "/dev/ttyUSB-none"
+                     f.TabControl1.SelectedTab = f.TabPage2
+                     f.num_AutoRepeatInterval.Value = 20
+                     f.num_MaxCount.Value = 100000
+                 End Sub)
+        Assert.StartsWith("Warning!: ", host.ClickForMessage(f.bt_AutoRepeatSend))
+        Threading.Thread.Sleep(300)
+        Assert.Equal("Auto Repeat Send", host.Read(Function() f.bt_AutoRepeatSend.Text))
+        Assert.Equal("0", host.Read(Function() f.tb_TotalSentCount.Text))
+        Assert.Equal(1, host.Read(Function() Application.OpenForms.Count))
     End Sub
 End Class
