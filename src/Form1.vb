@@ -58,13 +58,13 @@ Public Class Form1
     ''' <summary>
     ''' 240 limits unicast data, sizes the receive timeout and caps the parser buffer.
     ''' </summary>
-    Const MAX_PAKCET_SIZE As Integer = 240
+    Const MAX_PACKET_SIZE As Integer = 240
 
     Dim g_Str_Rcvd As String = ""
     Dim g_Str_Rcvd_Thread As String = ""
     Dim g_AutoRepeatSendStart As Boolean = False
     Dim g_AutoRepeatSendCount As Integer = 0
-    Dim g_AutoSendPktCount As Integer = 0
+    Dim g_AutoSendPktLength As Integer = 0
     Dim g_AutoPacketsCount As Integer = 0
     Dim g_CheckAutoReply As Boolean = False
     Dim g_RecvTick As Integer = 0
@@ -128,14 +128,14 @@ Public Class Form1
                 MSCOMM1.Close()
             Else
                 MSCOMM1.PortName = comboPort.Text
-                MSCOMM1.BaudRate = comboBardRate.Text
+                MSCOMM1.BaudRate = comboBaudRate.Text
                 MSCOMM1.Open()
                 MSCOMM1.DiscardInBuffer()
                 ' 10000 / baud is the milliseconds one 10-bit character takes. That is multiplied
                 ' by 240 bytes for a full packet, then 10 ms is added. At 9600 baud: 10000 / 9600
                 ' * 240 + 10 = 260 ms. At 115200 it comes to about 31 ms and is raised to the 100
                 ' ms floor.
-                g_RecvTimeout = ((10000 / comboBardRate.Text) * 240) + 10
+                g_RecvTimeout = ((10000 / comboBaudRate.Text) * 240) + 10
                 If (g_RecvTimeout < 100) Then g_RecvTimeout = 100
             End If
             UpdateCommPortStatus()
@@ -422,7 +422,7 @@ Public Class Form1
             lblMaxLength.Text = "(Max: 51 Bytes)"
         Else
             My.Settings.TXT_BROADCAST_DATA = tb_SendData.Text
-            tb_SendData.MaxLength = MAX_PAKCET_SIZE
+            tb_SendData.MaxLength = MAX_PACKET_SIZE
             If (My.Settings.TXT_SEND_DATA.Length <= tb_SendData.MaxLength) Then
                 tb_SendData.Text = My.Settings.TXT_SEND_DATA
             Else
@@ -478,7 +478,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Sends 256 raw bytes, 0 to 255, with no "=...:" header or CRLF. g_AutoSendPktCount records
+    ''' Sends 256 raw bytes, 0 to 255, with no "=...:" header or CRLF. g_AutoSendPktLength records
     ''' the length for UpdateSendCount.
     ''' </summary>
     Private Sub SendContinueData()
@@ -500,8 +500,8 @@ Public Class Form1
             bt_AutoRepeatSend.Text = "Auto Repeat Send"
             Return
         End If
-        g_AutoSendPktCount = tmp_Buff.Length
-        MSCOMM1.Write(tmp_Buff, 0, g_AutoSendPktCount)
+        g_AutoSendPktLength = tmp_Buff.Length
+        MSCOMM1.Write(tmp_Buff, 0, g_AutoSendPktLength)
 
     End Sub
     ''' <summary>
@@ -514,7 +514,7 @@ Public Class Form1
             Me.Invoke(d)
             Return
         End If
-        g_AutoRepeatSendCount = g_AutoRepeatSendCount + g_AutoSendPktCount
+        g_AutoRepeatSendCount = g_AutoRepeatSendCount + g_AutoSendPktLength
         tb_TotalSentCount.Text = g_AutoRepeatSendCount
         g_AutoPacketsCount = g_AutoPacketsCount + 1
         If (g_AutoPacketsCount >= num_MaxCount.Value) Then
@@ -698,7 +698,7 @@ Public Class Form1
                                 strInfo_thread = Mid(strInfo_thread, pos + 2)
                             Else
                                 'No end found. Set a flag to get more data from serial
-                                If (i < (MAX_PAKCET_SIZE + 7)) Then
+                                If (i < (MAX_PACKET_SIZE + 7)) Then
                                     Handled = True
                                 Else
                                     Add_Record(RECORD_TYPE.RECV, strInfo_thread)

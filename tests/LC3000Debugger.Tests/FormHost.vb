@@ -69,7 +69,7 @@ Public NotInheritable Class FormHost
     Public Sub OpenPort()
         Run(Sub()
                 Form.comboPort.Text = ModuleStub.PortPath
-                Form.comboBardRate.Text = "115200"
+                Form.comboBaudRate.Text = "115200"
                 If Not Form.MSCOMM1.IsOpen Then Form.btn_OpenCloseCommPort.PerformClick()
             End Sub)
         Assert.True(Read(Function() Form.MSCOMM1.IsOpen), "the port to the module stand-in did not open")

@@ -52,13 +52,13 @@ Public Class SerialJobsTests
         host.ClosePort()
         host.Run(Sub()
                      f.comboPort.Text = ModuleStub.PortPath
-                     f.comboBardRate.Text = "fast"
+                     f.comboBaudRate.Text = "fast"
                  End Sub)
         Assert.StartsWith("Warning!: ", host.ClickForMessage(f.btn_OpenCloseCommPort))
         Assert.False(host.Read(Function() f.MSCOMM1.IsOpen))
         host.Run(Sub()
                      f.comboPort.Text = "/dev/ttyUSB-none"
-                     f.comboBardRate.Text = "9600"
+                     f.comboBaudRate.Text = "9600"
                  End Sub)
         Assert.StartsWith("Warning!: ", host.ClickForMessage(f.btn_OpenCloseCommPort))
         Assert.False(host.Read(Function() f.MSCOMM1.IsOpen))
