@@ -140,7 +140,7 @@ Public Class Form1
             End If
             UpdateCommPortStatus()
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Warning!")
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Warning!")
         End Try
 
     End Sub
@@ -161,7 +161,7 @@ Public Class Form1
             Dim Color_Display As Color = Color.Black
             Dim time_Display As Date = Now()
 
-            str_Display = "" + time_Display.Minute.ToString("D02") + ":" + time_Display.Second.ToString("D02") + ":" + time_Display.Millisecond.ToString("D03")
+            str_Display = time_Display.Minute.ToString("D02") + ":" + time_Display.Second.ToString("D02") + ":" + time_Display.Millisecond.ToString("D03")
             Select Case (Type)
                 Case RECORD_TYPE.SEND
                     str_Display = str_Display + " Send: "
@@ -223,7 +223,7 @@ Public Class Form1
             MSCOMM1.Write(str_Send)
             Add_Record(RECORD_TYPE.SEND, str_Send)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Warning!")
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Warning!")
         End Try
    
     End Sub
@@ -258,7 +258,7 @@ Public Class Form1
 
     Private Sub bt_SetPriority_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_SetPriority.Click
         If (Not IsNumeric(tb_Pri_GroupIndex.Text)) Then Return
-        Dim tmp_Index As Integer = (tb_Pri_GroupIndex.Text)
+        Dim tmp_Index As Integer = tb_Pri_GroupIndex.Text
         ' D03 pads the index to three digits, so 7 becomes "007". Text that is not a number sends
         ' nothing.
         tb_sent_text.Text = "=" & CMD.APP_CMD_SET_PRIORITY & ":" & tmp_Index.ToString("D03") & "," & combo_Priority.SelectedIndex
@@ -282,7 +282,7 @@ Public Class Form1
 
     Private Sub bt_SetBindList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_SetBindList.Click
         If (Not IsNumeric(tb_SetBindListIndex.Text)) Then Return
-        Dim tmp_Index As Integer = (tb_SetBindListIndex.Text)
+        Dim tmp_Index As Integer = tb_SetBindListIndex.Text
         tb_sent_text.Text = "=" & CMD.APP_CMD_SET_BINDLIST & ":" & tmp_Index.ToString("D03") & "," & tb_SetBindListAddr.Text
         btn_SentStr.PerformClick()
     End Sub
@@ -359,9 +359,7 @@ Public Class Form1
             OpenDevice()
         End If
         If (chk_BroadcastMode.Checked) Then
-            Dim str_Tmp As String
-            str_Tmp = str_Send
-            tb_sent_text.Text = "=" & CMD.APP_CMD_BROADCAST & ":" & str_Tmp
+            tb_sent_text.Text = "=" & CMD.APP_CMD_BROADCAST & ":" & str_Send
             btn_SentStr.PerformClick()
         Else
             If (Not IsNumeric(tb_SendUID.Text)) Then
@@ -593,8 +591,7 @@ Public Class Form1
     ''' quiet-timeout log and g_Str_Rcvd_Thread feeds the auto-reply parser.
     ''' </summary>
     Private Sub Sp_Receiving()
-        Dim strInfo As String = ""
-        strInfo = MSCOMM1.ReadExisting()
+        Dim strInfo As String = MSCOMM1.ReadExisting()
         g_Str_Rcvd = g_Str_Rcvd + strInfo
         g_Str_Rcvd_Thread = g_Str_Rcvd_Thread + strInfo
     End Sub
@@ -602,9 +599,6 @@ Public Class Form1
     ''' Loops until evt_ThreadStarted is cleared, then sets evt_ThreadExited for RecvThreadClose.
     ''' </summary>
     Private Sub RecvThreadProc()
-        Dim lastTick As Integer = -1
-        Dim strInfo As String = ""
-        strInfo = ""
         Dim strData As String = ""
         Dim strInfo_thread As String = ""
         Dim i As Integer = 0
