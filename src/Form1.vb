@@ -135,7 +135,7 @@ Public Class Form1
                 ' by 240 bytes for a full packet, then 10 ms is added. At 9600 baud: 10000 / 9600
                 ' * 240 + 10 = 260 ms. At 115200 it comes to about 31 ms and is raised to the 100
                 ' ms floor.
-                g_RecvTimeout = ((10000 / comboBaudRate.Text) * 240) + 10
+                g_RecvTimeout = ((10000 / comboBaudRate.Text) * MAX_PACKET_SIZE) + 10
                 If (g_RecvTimeout < 100) Then g_RecvTimeout = 100
             End If
             UpdateCommPortStatus()
